@@ -30,15 +30,22 @@ Partial Public Class Form1
         End If
         Dim oldtxt As Array = Split(txt, " ", 2) ' get words
         For Loop1 = 0 To Settings.TreeView1.Nodes.Count - 1
+            ' a custom command (Ctrl+N in the Settings window) sends its chat sends
+            If Settings.TreeView1.Nodes(Loop1).Name Like "custom*" And oldtxt(0) = LCase(Settings.TreeView1.Nodes(Loop1).Text) Then
+                For Each reply As TreeNode In Settings.TreeView1.Nodes(Loop1).Nodes
+                    AIM_ChatSend(FormatCS(reply.Text, labArt.Text & " - " & labSong.Text, 0), True)
+                Next
+                Exit Sub
+            End If
         Next
 
-        If oldtxt(0) = Settings.CS("").Text Then ' if it is a local song play request
+        If oldtxt(0) = Settings.CS("cmdplay").Text Then ' if it is a local song play request
             ' play the song
             If UBound(oldtxt) > 0 Then
                 ' we also got other text
                 TxtSearch.Text = oldtxt(1)
                 If lstSearch.Items.Count = 1 Then
-                    Me.playfile(oldtxt(1), True)
+                    Me.playfile(lstSearch.Items(0), True)
                     AIM_ChatSend(FormatCS(Settings.CS("csplay").Text, labArt.Text & " - " & labSong.Text, "0"), True)
                 ElseIf lstSearch.Items.Count = 0 Then
                     AIM_ChatSend(Me.FormatCS(Settings.CS("csplayerror").Text, oldtxt(1), "0"), True)
@@ -56,14 +63,14 @@ Partial Public Class Form1
                 WMA.Ctlcontrols.play()
                 AIM_ChatSend(FormatCS(Settings.CS("csplay").Text, labArt.Text & " - " & labSong.Text, "0"), True)
             End If
-        ElseIf txt = Settings.CS("").Text Then
+        ElseIf txt = Settings.CS("cmdtray").Text Then
             ' go to tray, whats the point, youre not gonna use it.
             GoToTray()
             AIM_ChatSend(FormatCS(Settings.CS("cstray").Text, labArt.Text & " - " & labSong.Text, 0), True)
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdstop").Text Then
             WMA.Ctlcontrols.stop()
             AIM_ChatSend(FormatCS(Settings.CS("csstop").Text, labArt.Text & " - " & labSong.Text, 0), True)
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdplayed").Text Then
             AIM_ChatSend(FormatCS(Settings.CS("csplayed").Text, labArt.Text & " - " & labSong.Text, 0), True)
         ElseIf oldtxt(0) = Settings.CS("cmdrandom").Text Then
             Dim rand() As String = Split("", " ")
@@ -87,7 +94,7 @@ Partial Public Class Form1
         ElseIf oldtxt(0) = Settings.CS("cmdpause").Text Then
             WMA.Ctlcontrols.pause()
             AIM_ChatSend(FormatCS(Settings.CS("cspause").Text, labArt.Text & " - " & labSong.Text, 0), True)
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdprev").Text Then
             If history.Count = 0 Then
                 AIM_ChatSend(FormatCS(Settings.CS("cspreverror").Text, labArt.Text & " - " & labSong.Text, 0), True)
             Else
@@ -95,7 +102,7 @@ Partial Public Class Form1
                 history.Remove(history.Count)
                 AIM_ChatSend(FormatCS(Settings.CS("csprev").Text, labArt.Text & " - " & labSong.Text, 0), True)
             End If
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdclear").Text Then
             If UBound(oldtxt) = 0 Then
                 API2.ClearChatText()
                 AIM_ChatSend(FormatCS(Settings.CS("cschatclear").Text, labArt.Text & " - " & labSong.Text, 0), True)
@@ -145,7 +152,7 @@ Partial Public Class Form1
                     AIM_ChatSend(Me.FormatCS(Settings.CS("csmodeerror").Text, oldtxt(1), 0), True)
                 End If
             End If
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdxmode").Text Then
             If UBound(oldtxt) > 0 Then
                 If oldtxt(1) = "shuffle" Or oldtxt(1) = "random" Or oldtxt(1) = "rnd" Then
                     ShuffleToolStripMenuItem.Checked = False
@@ -159,7 +166,7 @@ Partial Public Class Form1
                     AIM_ChatSend(Me.FormatCS(Settings.CS("csxmodeerror").Text, oldtxt(1), 0), True)
                 End If
             End If
-        ElseIf txt = Settings.CS("").Text Then
+        ElseIf txt = Settings.CS("cmdshow").Text Then
             Me.Show()
             My.Settings.tray = False
             Me.Show()
@@ -217,7 +224,17 @@ Partial Public Class Form1
             Else
                 AIM_ChatSend(Me.FormatCS(Settings.CS("csloaderror").Text, oldtxt(1), 0), True)
             End If
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdsave").Text Then
+            Dim all As String = ""
+            For Loop1 = 0 To list2.Items.Count - 1
+                all += list2.Items(Loop1) & vbCrLf
+            Next
+            If SaveFile(all, oldtxt(1)) Then
+                AIM_ChatSend(Me.FormatCS(Settings.CS("cssave").Text, oldtxt(1), list2.Items.Count), True)
+            Else
+                AIM_ChatSend(Me.FormatCS(Settings.CS("cssaveerror").Text, oldtxt(1), 0), True)
+            End If
+        ElseIf oldtxt(0) = Settings.CS("cmdclose").Text Then
             Me.Close()
         ElseIf oldtxt(0) = Settings.CS("cmdjoin").Text Then
             oldtxt = Split(oldtxt(1), ",")
@@ -226,10 +243,10 @@ Partial Public Class Form1
             Else
                 Process.Start("aim:gochat?room=" & oldtxt(0) & "&exchange=" & oldtxt(1))
             End If
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdff").Text Then
             WMA.Ctlcontrols.fastForward()
             AIM_ChatSend(Me.FormatCS(Settings.CS("csff").Text, oldtxt(0), 0), True)
-        ElseIf oldtxt(0) = Settings.CS("").Text Then
+        ElseIf oldtxt(0) = Settings.CS("cmdfr").Text Then
             WMA.Ctlcontrols.fastReverse()
             AIM_ChatSend(Me.FormatCS(Settings.CS("csfr").Text, oldtxt(0), 0), True)
         ElseIf oldtxt(0) = Settings.CS("cmdforward").Text Then

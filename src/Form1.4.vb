@@ -174,12 +174,12 @@ Err0:
         Search.TopMost = True
         Search.ShowDialog()
     End Sub
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         CloseStuff()
         settings.Close()
         Me.Close()
     End Sub
-    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem.Click
 
         NoTray()
     End Sub
@@ -196,7 +196,7 @@ Err0:
         SkinAbout.TopMost = True
         SkinAbout.ShowDialog()
     End Sub
-    Private Sub DisplayWMPBoxToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DisplayWMPBoxToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayWMPBoxToolStripMenuItem.Click
         Me.WMA.Visible = Me.DisplayWMPBoxToolStripMenuItem.Checked
         My.Settings.wmp = Me.DisplayWMPBoxToolStripMenuItem.Checked
         ' Resetting Dock to None and back to Fill makes the panel lay out again after the player's
@@ -204,10 +204,10 @@ Err0:
         Me.TableLayoutPanel1.Dock = DockStyle.None
         Me.TableLayoutPanel1.Dock = DockStyle.Fill
     End Sub
-    Private Sub MuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MuteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
         WMA.settings.mute = Me.MuteToolStripMenuItem.Checked
     End Sub
-    Private Sub ExpandAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExpandAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandAllToolStripMenuItem.Click
         Dim x As Integer
         For x = 0 To Me.TreeView1.Nodes.Count - 1
             Me.TreeView1.Nodes(x).Expand()
@@ -215,14 +215,14 @@ Err0:
         ' This needs at least one root node, since Nodes(0) throws on an empty tree.
         Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
     End Sub
-    Private Sub ColapseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ColapseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColapseAllToolStripMenuItem.Click
         Dim x As Integer
         For x = 0 To Me.TreeView1.Nodes.Count - 1
             Me.TreeView1.Nodes(x).Collapse()
         Next
         Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
     End Sub
-    Private Sub StopFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StopFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopFileToolStripMenuItem.Click
         ' If no tree node is selected, the statement that reads its Index fails as a whole. The
         ' stop still happens, but no chat message is sent.
         On Error Resume Next
@@ -299,7 +299,7 @@ Err0:
         If labAlbum.Text = "unknown" Then Me.picAlbum.Image = My.Resources.nope Else Me.picAlbum.ImageLocation = "http://thumbs.example/thumb.php?q=" + Replace(sArray(0), " ", "+") + "&artist=" + Me.labArt.Text + "&size=100"
 
     End Sub
-    Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearPlaylistToolStripMenuItem.Click
         Me.ListBox1.Items.Clear()
         Me.list2.Items.Clear()
         Me.TreeView1.Nodes.Clear()
@@ -351,7 +351,7 @@ Err0:
         Next
 err:
     End Sub
-    Private Sub DisplaySongsAsNodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DisplaySongsAsNodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplaySongsAsNodesToolStripMenuItem.Click
         ' Both views are hidden first so that exactly one is visible afterward.
         Me.TreeView1.Visible = False
         Me.ListBox1.Visible = False
@@ -384,7 +384,7 @@ err:
         Return text
     End Function
 
-    Private Sub tmrRand_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrRand_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrRand.Tick
         ' The timer switches itself off on the first tick after shuffle is cleared.
         Me.tmrRand.Enabled = Me.ShuffleToolStripMenuItem.Checked
         If WMA.playState = WMPPlayState.wmppsStopped Then
@@ -396,12 +396,12 @@ err:
             End If
         End If
     End Sub
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         PanSearch.Visible = False
         ExpandAllToolStripMenuItem.Enabled = Me.TreeView1.Visible
         ColapseAllToolStripMenuItem.Enabled = Me.TreeView1.Visible
     End Sub
-    Private Sub SearchFilesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SearchFilesToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchFilesToolStripMenuItem.Click
         Me.PanSearch.Visible = True
         ' Expand and collapse stay disabled while the search panel is shown. Closing the panel
         ' re-enables them only if the tree view is visible.

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Rebuilds the filtered list from scratch on each change so old matches never linger.
     ''' </summary>
-    Private Sub TxtSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSearch.TextChanged
 
         lstSearch.Items.Clear()
         Dim i As Integer
@@ -22,19 +22,19 @@ Partial Public Class Form1
 
         End Sub
 
-    Private Sub TreeView1_DoubleClick1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TreeView1_DoubleClick1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeView1.DoubleClick, PlayFileToolStripMenuItem.Click
         play()
         ' Sent after playing, so the chat line reads the artist and song labels as they stand at
         ' that point. The list double-click handlers follow the same order.
         AIM_ChatSend(FormatCS(settings.CS("csplay").Text, labArt.Text + " - " + labSong.Text, "0"), True)
     End Sub
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
         playfile(ListBox1.SelectedItem, True)
         AIM_ChatSend(FormatCS(settings.CS("csplay").Text, labArt.Text + " - " + labSong.Text, "0"), True)
     End Sub
 
-    Private Sub lstSearch_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lstSearch_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSearch.DoubleClick
         playfile(lstSearch.SelectedItem, True)
         AIM_ChatSend(FormatCS(settings.CS("csplay").Text, labArt.Text + " - " + labSong.Text, "0"), True)
     End Sub

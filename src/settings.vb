@@ -1,5 +1,29 @@
 Public Class settings
     Public setting As String = Nothing
+
+    ''' <summary>
+    ''' Each new window starts from the command tree that CloseStuff saved, custom commands
+    ''' included: a reply's line comes before its command's, whose Name starts "cmd" or "custom".
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        If My.Settings.cmds = "" Then Exit Sub
+        Dim replies As New List(Of TreeNode)
+        TreeView1.Nodes.Clear()
+        For Each line As String In Split(My.Settings.cmds, vbNewLine)
+            Dim item() As String = Split(line, "|", 2)
+            If UBound(item) = 0 Then Continue For
+            Dim node As New TreeNode(item(1))
+            node.Name = item(0)
+            If node.Name Like "cmd*" Or node.Name Like "custom*" Then
+                node.Nodes.AddRange(replies.ToArray())
+                TreeView1.Nodes.Add(node)
+                replies.Clear()
+            Else
+                replies.Add(node)
+            End If
+        Next
+    End Sub
     ''' <summary>
     ''' Every way of closing the window saves, not just the OK button.
     ''' </summary>
@@ -70,6 +94,7 @@ Public Class settings
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         help.Show()
+        help.RichTextBox1.Rtf = My.Resources.cmds
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
