@@ -18,7 +18,7 @@ Namespace prjTurnItUpBitch
         ''' <summary>The newest line of the chat, "" when the chat is empty.</summary>
         Public Function ChatLastLine() As String
             If Not IO.File.Exists(Room()) Then Return ""
-            Dim lines() As String = Split(Replace(IO.File.ReadAllText(Room()), vbCr, "").TrimEnd(), vbLf)
+            Dim lines() As String = Split(IO.File.ReadAllText(Room()).Replace(vbCr, "").TrimEnd(), vbLf)
             Return lines(UBound(lines))
         End Function
 
