@@ -20,6 +20,7 @@ Public Module UI
         If host Is Nothing Then
             Directory.CreateDirectory(Folder)
             Environment.SetEnvironmentVariable("CHATROOM", ChatRoom)
+            Environment.SetEnvironmentVariable("Temp", Folder & "/")
             Dim ready As New ManualResetEvent(False)
             Dim loop1 As New Thread(Sub()
                                         host = New Control()
