@@ -7,6 +7,10 @@ Partial Public Class Form1
     ''' The title of the song that plays now; playfile keeps it in history when the next one starts.
     ''' </summary>
     Dim playing As String = ""
+    ''' <summary>
+    ''' How many chat lines the chat scan has read; -1 until its first tick.
+    ''' </summary>
+    Dim chatread As Integer = -1
 
 #Region "Playlist"
     ''' <summary>
@@ -171,19 +175,24 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reads the newest chat line; a new one that this program did not send goes to parse. The
-    ''' line that stands at the first tick is taken as read.
+    ''' Reads the chat a line a tick; a line that this program did not send goes to parse. The lines
+    ''' that stand at the first tick are taken as read.
     ''' </summary>
     Private Sub tmrChat_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrChat.Tick
-        Dim line As String = API2.ChatLastLine()
-        If tmp Is Nothing Then tmp = line
-        If line = tmp Then Exit Sub
-        tmp = line
+        Dim lines() As String = API2.ChatLines()
+        If chatread < 0 Or chatread > lines.Length Then chatread = lines.Length
+        If chatread = lines.Length Then Exit Sub
+        chatread = chatread + 1
+        Dim line As String = lines(chatread - 1)
         If Not line.StartsWith(API2.ScreenName & ":") Then parse(RemoveHTMLTags(Mid(line, InStr(line, ":") + 1)))
     End Sub
 
+    ''' <summary>
+    ''' Turns the scan on or off; lines that came while it was off are taken as read.
+    ''' </summary>
     Private Sub EnableChatScanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableChatScanToolStripMenuItem.Click
         tmrChat.Enabled = EnableChatScanToolStripMenuItem.Checked
+        chatread = -1
     End Sub
 #End Region
 
@@ -238,13 +247,13 @@ Partial Public Class Form1
             Case "black"
                 colours = New Color() {Color.Black, Color.Black, Color.FromArgb(40, 40, 40), Color.White}
             Case "creepy orange"
-                colours = New Color() {Color.DarkOrange, Color.FromArgb(60, 30, 0), Color.Black, Color.Orange}
+                colours = New Color() {Color.FromArgb(90, 40, 0), Color.FromArgb(60, 30, 0), Color.Black, Color.Orange}
             Case "puke"
                 colours = New Color() {Color.YellowGreen, Color.Olive, Color.FromArgb(170, 180, 60), Color.FromArgb(70, 50, 0)}
             Case "pink hearts"
                 colours = New Color() {Color.HotPink, Color.LightPink, Color.MistyRose, Color.DeepPink}
             Case "pink"
-                colours = New Color() {Color.Pink, Color.LavenderBlush, Color.HotPink, Color.White}
+                colours = New Color() {Color.PaleVioletRed, Color.Pink, Color.HotPink, Color.White}
             Case Else
                 colours = New Color() {Color.CornflowerBlue, SystemColors.Control, Color.FromArgb(21, 111, 200), Color.White}
         End Select

@@ -15,11 +15,10 @@ Namespace prjTurnItUpBitch
             IO.File.AppendAllText(Room(), ScreenName & ": " & text & vbLf)
         End Sub
 
-        ''' <summary>The newest line of the chat, "" when the chat is empty.</summary>
-        Public Function ChatLastLine() As String
-            If Not IO.File.Exists(Room()) Then Return ""
-            Dim lines() As String = Split(IO.File.ReadAllText(Room()).Replace(vbCr, "").TrimEnd(), vbLf)
-            Return lines(UBound(lines))
+        ''' <summary>The lines of the chat, oldest first.</summary>
+        Public Function ChatLines() As String()
+            If Not IO.File.Exists(Room()) Then Return New String() {}
+            Return IO.File.ReadAllText(Room()).Replace(vbCr, "").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         End Function
 
         Public Sub ClearChatText()

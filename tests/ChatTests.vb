@@ -150,12 +150,15 @@ Public Class ChatTests
         UI.Run(Sub(main)
                    File.AppendAllText(UI.ChatRoom, "eliteamp: pause" & vbLf)
                    Assert.False(UI.Wait(Function() UI.Replies().Length > 1, 0.5))
-                   File.AppendAllText(UI.ChatRoom, "someone: <font>volume 30</font>" & vbLf)
-                   Assert.True(UI.Wait(Function() UI.Replies().Length = 2))
+                   File.AppendAllText(UI.ChatRoom, "someone: <font>volume 30</font>" & vbLf & "someone: volume 30" & vbLf)
+                   Assert.True(UI.Wait(Function() UI.Replies().Length = 3))
                    Assert.Equal(30, main.WMA.settings.volume)
                    main.EnableChatScanToolStripMenuItem.PerformClick()
                    File.AppendAllText(UI.ChatRoom, "someone: volume 20" & vbLf)
-                   Assert.False(UI.Wait(Function() UI.Replies().Length > 2, 0.5))
+                   Assert.False(UI.Wait(Function() UI.Replies().Length > 3, 0.5))
+                   main.EnableChatScanToolStripMenuItem.PerformClick()
+                   Assert.False(UI.Wait(Function() UI.Replies().Length > 3, 0.5))
+                   Assert.Equal(30, main.WMA.settings.volume)
                End Sub)
     End Sub
 

@@ -67,7 +67,7 @@ Public Class WindowTests
                    main.DisplayInfoBoxToolStripMenuItem.PerformClick()
                    main.DisplayWMPBoxToolStripMenuItem.PerformClick()
                    main.DisplaySongsAsNodesToolStripMenuItem.PerformClick()
-                   main.PinkToolStripMenuItem.PerformClick()
+                   main.PukeToolStripMenuItem.PerformClick()
                    main.Close()
                    Saved.Reload()
                    Using again As New Form1
@@ -76,7 +76,7 @@ Public Class WindowTests
                        Assert.Equal(0, again.TableLayoutPanel1.RowStyles(0).Height)
                        Assert.False(again.WMA.Visible Or again.TreeView1.Visible)
                        Assert.True(again.ListBox1.Visible)
-                       Assert.Equal(Color.Pink, again.MenuStrip1.BackColor)
+                       Assert.Equal(Color.YellowGreen, again.MenuStrip1.BackColor)
                    End Using
                End Sub)
     End Sub
