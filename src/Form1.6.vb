@@ -200,6 +200,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         NotifyIcon1.Icon = Me.Icon
         NotifyIcon1.ContextMenuStrip = menu1
+        PanSearch.Dock = DockStyle.Fill
         DisplayInfoBoxToolStripMenuItem.Checked = My.Settings.infobox
         DisplayWMPBoxToolStripMenuItem.Checked = My.Settings.wmp
         DisplaySongsAsNodesToolStripMenuItem.Checked = My.Settings.nodes

@@ -67,7 +67,7 @@ Public Class PlaylistTests
         UI.Run(Sub(main)
                    main.LoadDir(MakeMusic())
                    main.SearchFilesToolStripMenuItem.PerformClick()
-                   Assert.True(main.PanSearch.Visible)
+                   Assert.True(main.PanSearch.Visible And main.ClientRectangle.Contains(main.PanSearch.Bounds))
                    main.TxtSearch.Text = "SOLO"
                    Assert.Equal({"Solo"}, main.lstSearch.Items.Cast(Of String).ToArray())
                    main.lstSearch.SelectedIndex = 0
