@@ -168,7 +168,9 @@ Namespace Global.AxWMPLib
             End Get
         End Property
 
+        ''' <summary>The loaded media when the URL is the one loaded, else the file read anew.</summary>
         Public Function newMedia(ByVal url As String) As WMPLib.IWMPMedia
+            If url = path Then Return media
             Return New WMPLib.IWMPMedia(url)
         End Function
 
