@@ -65,24 +65,30 @@ Namespace Global.WMPLib
             Me.player = player
         End Sub
 
+        ''' <summary>
+        ''' Runs the clock up to now: at the end the media starts over in loop mode, else it stops.
+        ''' </summary>
+        Friend Sub Advance()
+            If player.state <> WMPPlayState.wmppsPlaying Then Exit Sub
+            position += (Date.Now - since).TotalSeconds * rate
+            since = Date.Now
+            Dim length As Double = player.currentMedia.duration
+            If position >= length Then
+                If player.settings.loopMode And length > 0 Then
+                    position = position Mod length
+                Else
+                    position = length
+                    player.state = WMPPlayState.wmppsStopped
+                End If
+            ElseIf position < 0 Then
+                position = 0
+                rate = 1
+            End If
+        End Sub
+
         Public Property currentPosition() As Double
             Get
-                If player.state = WMPPlayState.wmppsPlaying Then
-                    position += (Date.Now - since).TotalSeconds * rate
-                    since = Date.Now
-                    Dim length As Double = player.currentMedia.duration
-                    If position >= length Then
-                        If player.settings.loopMode And length > 0 Then
-                            position = position Mod length
-                        Else
-                            position = length
-                            player.state = WMPPlayState.wmppsStopped
-                        End If
-                    ElseIf position < 0 Then
-                        position = 0
-                        rate = 1
-                    End If
-                End If
+                Advance()
                 Return position
             End Get
             Set(ByVal value As Double)
@@ -113,10 +119,8 @@ Namespace Global.WMPLib
         End Sub
 
         Public Sub pause()
-            If player.state = WMPPlayState.wmppsPlaying Then
-                Dim now As Double = currentPosition
-                If player.state = WMPPlayState.wmppsPlaying Then player.state = WMPPlayState.wmppsPaused
-            End If
+            Advance()
+            If player.state = WMPPlayState.wmppsPlaying Then player.state = WMPPlayState.wmppsPaused
         End Sub
 
         Public Sub [stop]()
@@ -163,7 +167,7 @@ Namespace Global.AxWMPLib
 
         Public ReadOnly Property playState() As WMPLib.WMPPlayState
             Get
-                Dim now As Double = Ctlcontrols.currentPosition
+                Ctlcontrols.Advance()
                 Return state
             End Get
         End Property
