@@ -212,15 +212,15 @@ Err0:
         For x = 0 To Me.TreeView1.Nodes.Count - 1
             Me.TreeView1.Nodes(x).Expand()
         Next
-        ' This needs at least one root node, since Nodes(0) throws on an empty tree.
-        Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
+        ' An empty tree has no first node to select.
+        If Me.TreeView1.Nodes.Count > 0 Then Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
     End Sub
     Private Sub ColapseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColapseAllToolStripMenuItem.Click
         Dim x As Integer
         For x = 0 To Me.TreeView1.Nodes.Count - 1
             Me.TreeView1.Nodes(x).Collapse()
         Next
-        Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
+        If Me.TreeView1.Nodes.Count > 0 Then Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
     End Sub
     Private Sub StopFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopFileToolStripMenuItem.Click
         ' If no tree node is selected, the statement that reads its Index fails as a whole. The
@@ -296,7 +296,7 @@ Err0:
         ' spaces are replaced.
         sArray = Split(WMA.newMedia(url).getItemInfo("album"), "(")
         ' This tests the label, which was set to "unknown" above when the album tag was empty.
-        If labAlbum.Text = "unknown" Then Me.picAlbum.Image = My.Resources.nope Else Me.picAlbum.ImageLocation = "http://thumbs.example/thumb.php?q=" + Replace(sArray(0), " ", "+") + "&artist=" + Me.labArt.Text + "&size=100"
+        If labAlbum.Text = "unknown" Then Me.picAlbum.Image = My.Resources.nope Else Me.picAlbum.ImageLocation = "http://thumbs.example/thumb.php?q=" + Replace(Uri.EscapeDataString(sArray(0)), "%20", "+") + "&artist=" + Uri.EscapeDataString(Me.labArt.Text) + "&size=100"
 
     End Sub
     Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearPlaylistToolStripMenuItem.Click
@@ -312,7 +312,7 @@ Err0:
             ' One entry per line, each ending in CRLF, in list2 order.
             all += Me.list2.Items(x) & vbCrLf
         Next x
-        Dim fs As New FileStream("playlist.txt", FileMode.OpenOrCreate)
+        Dim fs As New FileStream("playlist.txt", FileMode.Create)
         fs.Write(enc.GetBytes(all), 0, enc.GetBytes(all).Length)
         fs.Close()
         SaveFile("j", "cvb.txt")
@@ -337,7 +337,7 @@ Err0:
         Dim arr As String
         For Each arr In Open1.FileNames
             For i = 0 To UBound(extension) - 1
-                If Mid(arr, Len(arr) - 2, 3) = extension(i) Then Exit For
+                If LCase(Mid(arr, Len(arr) - 2, 3)) = extension(i) Then Exit For
             Next i
             ' The list has eight entries but the loop stops before the last one, so the "x" entry
             ' is never compared. i ends at 7 only when none of the real extensions matched the

@@ -33,6 +33,8 @@ Public Class PlaylistTests
                    Dim seen = UI.Answer(Sub() main.LoadFilesToolStripMenuItem.PerformClick(), Path.Combine(MakeMusic(), "notes.txt"))
                    Assert.Contains("Load error", seen)
                    Assert.Equal(0, main.ListBox1.Items.Count)
+                   UI.Answer(Sub() main.LoadFilesToolStripMenuItem.PerformClick(), UI.MakeSong("music/LOUD.WAV", 1))
+                   Assert.Equal({"LOUD"}, main.ListBox1.Items.Cast(Of String).ToArray())
                End Sub)
     End Sub
 
@@ -89,6 +91,8 @@ Public Class PlaylistTests
                    Assert.False(main.TreeView1.Nodes(0).IsExpanded)
                    main.ClearPlaylistToolStripMenuItem.PerformClick()
                    Assert.Equal(0, main.TreeView1.Nodes.Count + main.ListBox1.Items.Count + main.list2.Items.Count)
+                   main.ExpandAllToolStripMenuItem.PerformClick()
+                   main.ColapseAllToolStripMenuItem.PerformClick()
                End Sub)
     End Sub
 
