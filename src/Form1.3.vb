@@ -21,7 +21,7 @@ Partial Public Class Form1
                     txt = Mid(txt, 2, Len(txt))
                 End If
             Else
-                If Mid(txt, Len(txt), 1) <> Settings.TextBox1.Text Then
+                If Strings.Right(txt, 1) <> Settings.TextBox1.Text Then
                     Exit Sub
                 Else
                     txt = Mid(txt, 1, Len(txt) - 1)
@@ -29,6 +29,7 @@ Partial Public Class Form1
             End If
         End If
         Dim oldtxt As Array = Split(txt, " ", 2) ' get words
+        If UBound(oldtxt) = 0 Then oldtxt = Split(txt & " ", " ", 2) ' a command without its word gets an empty one
         For Loop1 = 0 To Settings.TreeView1.Nodes.Count - 1
             ' a custom command (Ctrl+N in the Settings window) sends its chat sends
             If Settings.TreeView1.Nodes(Loop1).Name Like "custom*" And oldtxt(0) = LCase(Settings.TreeView1.Nodes(Loop1).Text) Then
@@ -41,7 +42,7 @@ Partial Public Class Form1
 
         If oldtxt(0) = Settings.CS("cmdplay").Text Then ' if it is a local song play request
             ' play the song
-            If UBound(oldtxt) > 0 Then
+            If oldtxt(1) <> "" Then
                 ' we also got other text
                 TxtSearch.Text = oldtxt(1)
                 If lstSearch.Items.Count = 1 Then
@@ -74,7 +75,7 @@ Partial Public Class Form1
             AIM_ChatSend(FormatCS(Settings.CS("csplayed").Text, labArt.Text & " - " & labSong.Text, 0), True)
         ElseIf oldtxt(0) = Settings.CS("cmdrandom").Text Then
             Dim rand() As String = Split("", " ")
-            If UBound(oldtxt) > 0 Then
+            If oldtxt(1) <> "" Then
                 For Loop1 = 0 To ListBox1.Items.Count - 1
                     If InStr(LCase(ListBox1.Items(Loop1)), LCase(oldtxt(1))) Then
                         rand(0) += ListBox1.Items(Loop1) & "|"
@@ -87,7 +88,7 @@ Partial Public Class Form1
                 Else ' the term didnt match anything
                     AIM_ChatSend(Me.FormatCS(Settings.CS("csrandom").Text, oldtxt(1), 0), True)
                 End If
-            Else
+            ElseIf ListBox1.Items.Count > 0 Then
                 Me.playfile(ListBox1.Items(Me.RandomNumber(ListBox1.Items.Count - 1, 0)), True)
                 AIM_ChatSend(FormatCS(Settings.CS("csplay").Text, labArt.Text & " - " & labSong.Text, 0), True)
             End If
@@ -103,7 +104,7 @@ Partial Public Class Form1
                 AIM_ChatSend(FormatCS(Settings.CS("csprev").Text, labArt.Text & " - " & labSong.Text, 0), True)
             End If
         ElseIf oldtxt(0) = Settings.CS("cmdclear").Text Then
-            If UBound(oldtxt) = 0 Then
+            If oldtxt(1) = "" Then
                 API2.ClearChatText()
                 AIM_ChatSend(FormatCS(Settings.CS("cschatclear").Text, labArt.Text & " - " & labSong.Text, 0), True)
             Else
@@ -118,7 +119,7 @@ Partial Public Class Form1
                 End If
             End If
         ElseIf oldtxt(0) = Settings.CS("cmdremove").Text Then
-            If UBound(oldtxt) > 0 Then
+            If oldtxt(1) <> "" Then
                 Dim counter As Integer
                 Dim data2 As String = Nothing
                 For Loop1 = 0 To ListBox1.Items.Count - 1
@@ -139,7 +140,7 @@ Partial Public Class Form1
                 End If
             End If
         ElseIf oldtxt(0) = Settings.CS("cmdmode").Text Then
-            If UBound(oldtxt) > 0 Then
+            If oldtxt(1) <> "" Then
                 If oldtxt(1) = "shuffle" Or oldtxt(1) = "random" Or oldtxt(1) = "rnd" Then
                     ShuffleToolStripMenuItem.Checked = True
                     tmrRand.Enabled = True
@@ -153,7 +154,7 @@ Partial Public Class Form1
                 End If
             End If
         ElseIf oldtxt(0) = Settings.CS("cmdxmode").Text Then
-            If UBound(oldtxt) > 0 Then
+            If oldtxt(1) <> "" Then
                 If oldtxt(1) = "shuffle" Or oldtxt(1) = "random" Or oldtxt(1) = "rnd" Then
                     ShuffleToolStripMenuItem.Checked = False
                     tmrRand.Enabled = False

@@ -125,10 +125,14 @@ Public Class settings
 
             If e.Control = True Then
                 node = New TreeNode()
-                ' The name comes from the current top-level count. With the 23 built-in commands,
-                ' the first new one is "custom23".
-                node.Name = "custom" & TreeView1.Nodes.Count
-                node.Text = "NewCommand" & TreeView1.Nodes.Count
+                ' The number starts at the current top-level count and rises past the names in use.
+                ' With the 23 built-in commands, the first new one is "custom23".
+                Dim number As Integer = TreeView1.Nodes.Count
+                Do While TreeView1.Nodes.ContainsKey("custom" & number)
+                    number += 1
+                Loop
+                node.Name = "custom" & number
+                node.Text = "NewCommand" & number
                 node.Nodes.Add("new command chatsend")
                 If node.Name <> "" Then
                     TreeView1.Nodes.Add(node)
@@ -137,8 +141,9 @@ Public Class settings
                 node.Expand()
             End If
         ElseIf e.KeyCode = Keys.Delete Then
-            ' A child node's FullPath contains "\", so only top-level commands can be deleted.
-            If TreeView1.SelectedNode IsNot Nothing AndAlso InStr(TreeView1.SelectedNode.FullPath, "\") = 0 Then
+            ' A child node's FullPath contains "\", so only top-level commands can be deleted, and of
+            ' those only the custom ones, since parse looks up every built-in command.
+            If TreeView1.SelectedNode IsNot Nothing AndAlso InStr(TreeView1.SelectedNode.FullPath, "\") = 0 AndAlso TreeView1.SelectedNode.Name Like "custom*" Then
                 TreeView1.SelectedNode.Remove()
             End If
 

@@ -75,6 +75,7 @@ Public Class ChatTests
                    Say(main, "play one", "pause")
                    Assert.Equal({"</b>volume has been set to <b>40", "<b>loud</b> is not a valid value", "<b>101</b> is not a valid value"}, Say(main, "volume 40", "volume loud", "volume 101"))
                    Assert.Equal(40, main.WMA.settings.volume)
+                   Assert.Equal({"<b></b> is not a valid value", "The time is not valid", "The time is not valid"}, Say(main, "volume", "forward", "back"))
                    Assert.Equal({"Set media position forward by 1 minute(s), 10 second(s)", "Set media position back by 5 second(s)", "The time is not valid", "The time is not valid"}, Say(main, "forward 1,10", "back 5", "forward a,b", "back x"))
                    Assert.Equal(65, main.WMA.Ctlcontrols.currentPosition, 1)
                    Assert.Equal({"Fast forwarding..."}, Say(main, "ff"))
@@ -103,7 +104,7 @@ Public Class ChatTests
                    Assert.Equal({"</b>The playlist has been saved successfully", "</b>The path wasn't found"}, Say(main, "save " & music & "/list.txt", "save " & music & "/nowhere/list.txt"))
                    Assert.Equal({"</b>The playlist has been cleared"}, Say(main, "clear playlist"))
                    Assert.Equal(0, main.TreeView1.Nodes.Count + main.ListBox1.Items.Count)
-                   Assert.Equal({"</b>Loaded <b>2</b> song(s)", "</b>The path wasn't found", "</b>The path wasn't found"}, Say(main, "load " & music & "/list.txt", "load " & music & "/missing.wav", "load " & music & "/nothing"))
+                   Assert.Equal({"</b>Loaded <b>2</b> song(s)", "</b>The path wasn't found", "</b>The path wasn't found", "</b>The path wasn't found"}, Say(main, "load " & music & "/list.txt", "load " & music & "/missing.wav", "load " & music & "/nothing", "load"))
                    Assert.Equal(2, main.TreeView1.Nodes.Count)
                End Sub)
     End Sub
@@ -117,7 +118,11 @@ Public Class ChatTests
                    Assert.True(main.Visible And Not EliteAMP.My.MySettings.Default.tray)
                    Assert.Equal({"aim:gochat?room=myroom", "aim:gochat?room=myroom&exchange=5", "aim:goim?screenname=buddy&message=hi", "Opened IM session with <b>buddy", "aim:goaway?message=brb", "Away message set ""<b>brb</b>"""},
                                 Say(main, "join myroom", "join myroom,5", "sendim buddy,hi", "setaway brb"))
+                   Assert.Equal({"aim:gochat?room=", "aim:goaway?message=", "Away message set ""<b></b>"""}, Say(main, "join", "setaway"))
                    main.parse("clear chat")
+                   Assert.Equal({"eliteamp: </b>The chat has been cleared"}, File.ReadAllLines(UI.ChatRoom))
+                   File.AppendAllText(UI.ChatRoom, "someone: hi" & vbLf)
+                   main.parse("clear")
                    Assert.Equal({"eliteamp: </b>The chat has been cleared"}, File.ReadAllLines(UI.ChatRoom))
                    main.parse("close")
                    Assert.True(main.IsDisposed)
@@ -172,12 +177,18 @@ Public Class ChatTests
                    custom.Nodes(0).Text = "hi %artist"
                    Settings.CS("cmdpause").Text = "hold"
                    UI.Raise(Settings.TreeView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.N))
+                   UI.Raise(Settings.TreeView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.N))
+                   Settings.TreeView1.SelectedNode = Settings.TreeView1.Nodes("custom24")
                    UI.Raise(Settings.TreeView1, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                   Settings.TreeView1.SelectedNode = Settings.TreeView1.Nodes("cmdclose")
+                   UI.Raise(Settings.TreeView1, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                   UI.Raise(Settings.TreeView1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.N))
+                   Assert.Equal({"custom23", "custom25", "custom26"}, Settings.TreeView1.Nodes.Cast(Of TreeNode).Skip(23).Select(Function(n) n.Name).ToArray())
                    Settings.Button1.PerformClick()
                    Assert.Equal({"hi artist", "</b>media has been paused"}, Say(main, "hello", "hold", "pause"))
                    EliteAMP.My.MySettings.Default.Reload()
                    Assert.Equal("hold", Settings.CS("cmdpause").Text)
-                   Assert.Equal(24, Settings.TreeView1.Nodes.Count)
+                   Assert.Equal(26, Settings.TreeView1.Nodes.Count)
                    Assert.Equal("hi %artist", Settings.CS("custom23").Nodes(0).Text)
                End Sub)
     End Sub
