@@ -21,6 +21,8 @@ Public Module UI
             Directory.CreateDirectory(Folder)
             Environment.SetEnvironmentVariable("CHATROOM", ChatRoom)
             Environment.SetEnvironmentVariable("Temp", Folder & "/")
+            ' Mono's file dialog opens in the desktop folder and refuses a typed path when that folder is missing.
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Folder)
             Dim ready As New ManualResetEvent(False)
             Dim loop1 As New Thread(Sub()
                                         host = New Control()
