@@ -3,47 +3,47 @@ Imports System.Text
 Imports WMPLib
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    Public Sub LoadSkin(ByVal skins As String)
+    Public Sub LoadSkin(ByVal path As String)
         ' Any failure, such as a missing field or bad Base64, jumps to Err0, which applies the
         ' blue skin and reports the file name.
         On Error GoTo Err0
-        Dim sArray() As String
-        Dim strResult() As String
-        Dim ch As String = ""
+        Dim fields() As String
+        Dim segments() As String
+        Dim errInfo As String = ""
         ' A skin file is split on "!+". Segment 0 is Base64 ASCII text of "|"-separated fields:
         ' name, about text, four ARGB colours (menu, table, tree back, text), three ImageLayout
         ' values and a four-character image flag string. Segments 1 to 4 are Base64 PNG images.
-        strResult = Split(GetFileContents(skins, ch), "!+")
-        sArray = Split(System.Text.Encoding.ASCII.GetString(System.Convert.FromBase64String(strResult(0))), "|")
-        SkinAbout.Label1.Text = sArray(1)
-        SkinAbout.Text = "About skin: " + sArray(0)
-        Me.AboutTheCurrentSkinToolStripMenuItem.Text = "About the current skin: " + sArray(0)
-        Me.MenuStrip1.BackColor = Color.FromArgb(CInt(sArray(2)))
-        Me.TableLayoutPanel1.BackColor = Color.FromArgb(CInt(sArray(3)))
-        Me.TreeView1.BackColor = Color.FromArgb(CInt(sArray(4)))
-        Me.TreeView1.ForeColor = Color.FromArgb(CInt(sArray(5)))
-        Me.TableLayoutPanel1.BackgroundImageLayout = CType(CInt(sArray(6)), ImageLayout)
-        Me.MenuStrip1.BackgroundImageLayout = CType(CInt(sArray(7)), ImageLayout)
-        Me.Panel1.BackgroundImageLayout = CType(CInt(sArray(8)), ImageLayout)
+        segments = Split(GetFileContents(path, errInfo), "!+")
+        fields = Split(System.Text.Encoding.ASCII.GetString(System.Convert.FromBase64String(segments(0))), "|")
+        SkinAbout.Label1.Text = fields(1)
+        SkinAbout.Text = "About skin: " + fields(0)
+        Me.AboutTheCurrentSkinToolStripMenuItem.Text = "About the current skin: " + fields(0)
+        Me.MenuStrip1.BackColor = Color.FromArgb(CInt(fields(2)))
+        Me.TableLayoutPanel1.BackColor = Color.FromArgb(CInt(fields(3)))
+        Me.TreeView1.BackColor = Color.FromArgb(CInt(fields(4)))
+        Me.TreeView1.ForeColor = Color.FromArgb(CInt(fields(5)))
+        Me.TableLayoutPanel1.BackgroundImageLayout = CType(CInt(fields(6)), ImageLayout)
+        Me.MenuStrip1.BackgroundImageLayout = CType(CInt(fields(7)), ImageLayout)
+        Me.Panel1.BackgroundImageLayout = CType(CInt(fields(8)), ImageLayout)
 
 
         Dim strTemp As String
-        Me.TreeView1.ForeColor = Color.FromArgb(CInt(sArray(5)))
+        Me.TreeView1.ForeColor = Color.FromArgb(CInt(fields(5)))
 
-        Me.labAlbum.ForeColor = Color.FromArgb(sArray(5))
-        Me.labArt.ForeColor = Color.FromArgb(sArray(5))
-        Me.labGen.ForeColor = Color.FromArgb(sArray(5))
-        Me.labSize.ForeColor = Color.FromArgb(sArray(5))
-        Me.labSong.ForeColor = Color.FromArgb(sArray(5))
-        Me.Label2.ForeColor = Color.FromArgb(sArray(5))
-        Me.Label3.ForeColor = Color.FromArgb(sArray(5))
-        Me.Label4.ForeColor = Color.FromArgb(sArray(5))
-        Me.Label5.ForeColor = Color.FromArgb(sArray(5))
-        Me.Label6.ForeColor = Color.FromArgb(sArray(5))
-        Me.MenuStrip1.Items.Item(0).ForeColor = Color.FromArgb(sArray(5))
-        Me.MenuStrip1.Items.Item(1).ForeColor = Color.FromArgb(sArray(5))
-        Me.MenuStrip1.Items.Item(2).ForeColor = Color.FromArgb(sArray(5))
-        Me.MenuStrip1.Items.Item(3).ForeColor = Color.FromArgb(sArray(5))
+        Me.labAlbum.ForeColor = Color.FromArgb(fields(5))
+        Me.labArt.ForeColor = Color.FromArgb(fields(5))
+        Me.labGen.ForeColor = Color.FromArgb(fields(5))
+        Me.labSize.ForeColor = Color.FromArgb(fields(5))
+        Me.labSong.ForeColor = Color.FromArgb(fields(5))
+        Me.Label2.ForeColor = Color.FromArgb(fields(5))
+        Me.Label3.ForeColor = Color.FromArgb(fields(5))
+        Me.Label4.ForeColor = Color.FromArgb(fields(5))
+        Me.Label5.ForeColor = Color.FromArgb(fields(5))
+        Me.Label6.ForeColor = Color.FromArgb(fields(5))
+        Me.MenuStrip1.Items.Item(0).ForeColor = Color.FromArgb(fields(5))
+        Me.MenuStrip1.Items.Item(1).ForeColor = Color.FromArgb(fields(5))
+        Me.MenuStrip1.Items.Item(2).ForeColor = Color.FromArgb(fields(5))
+        Me.MenuStrip1.Items.Item(3).ForeColor = Color.FromArgb(fields(5))
         ' Temp names carry the SkinLoad count, which rises after each successful load. New images
         ' therefore never overwrite files that Image.FromFile still holds open for an earlier
         ' skin.
@@ -63,44 +63,44 @@ Partial Public Class Form1
         ' Flag characters in field 9 are read by 1-based position. Position 4 is the about picture
         ' (segment 1), 1 is the table background (segment 2), 3 is the menu strip (segment 3) and
         ' 2 is Panel1 (segment 4).
-        If Mid(sArray(9), 4, 1) = 1 Then
+        If Mid(fields(9), 4, 1) = 1 Then
             Dim fs2 As New FileStream(strTemp + "temp1" + SkinLoad.ToString + ".png", FileMode.Create)
-            fs2.Write(Convert.FromBase64String(strResult(1)), 0, Convert.FromBase64String(strResult(1)).Length)
+            fs2.Write(Convert.FromBase64String(segments(1)), 0, Convert.FromBase64String(segments(1)).Length)
             fs2.Close()
         End If
-        If Mid(sArray(9), 1, 1) = 1 Then
+        If Mid(fields(9), 1, 1) = 1 Then
             Dim fs2 As New FileStream(strTemp + "temp2" + SkinLoad.ToString + ".png", FileMode.Create)
-            fs2.Write(Convert.FromBase64String(strResult(2)), 0, Convert.FromBase64String(strResult(2)).Length)
+            fs2.Write(Convert.FromBase64String(segments(2)), 0, Convert.FromBase64String(segments(2)).Length)
             fs2.Close()
         End If
-        If Mid(sArray(9), 3, 1) = 1 Then
+        If Mid(fields(9), 3, 1) = 1 Then
             Dim fs2 As New FileStream(strTemp + "temp3" + SkinLoad.ToString + ".png", FileMode.Create)
-            fs2.Write(Convert.FromBase64String(strResult(3)), 0, Convert.FromBase64String(strResult(3)).Length)
+            fs2.Write(Convert.FromBase64String(segments(3)), 0, Convert.FromBase64String(segments(3)).Length)
             fs2.Close()
         End If
-        If Mid(sArray(9), 2, 1) = 1 Then
+        If Mid(fields(9), 2, 1) = 1 Then
             Dim fs2 As New FileStream(strTemp + "temp4" + SkinLoad.ToString + ".png", FileMode.Create)
-            fs2.Write(Convert.FromBase64String(strResult(4)), 0, Convert.FromBase64String(strResult(4)).Length)
+            fs2.Write(Convert.FromBase64String(segments(4)), 0, Convert.FromBase64String(segments(4)).Length)
             fs2.Close()
         End If
 
         ' Images load only after all four files are written. A zero flag clears the matching
         ' background, but the about picture keeps its previous image.
-        If Mid(sArray(9), 4, 1) = 1 Then
+        If Mid(fields(9), 4, 1) = 1 Then
             SkinAbout.PictureBox1.Image = Image.FromFile(strTemp + "temp1" + SkinLoad.ToString + ".png")
         End If
-        If Mid(sArray(9), 1, 1) = 1 Then
+        If Mid(fields(9), 1, 1) = 1 Then
             Me.TableLayoutPanel1.BackgroundImage = Image.FromFile(strTemp + "temp2" + SkinLoad.ToString + ".png")
         Else
 
             Me.TableLayoutPanel1.BackgroundImage = Nothing
         End If
-        If Mid(sArray(9), 3, 1) = 1 Then
+        If Mid(fields(9), 3, 1) = 1 Then
             Me.MenuStrip1.BackgroundImage = Image.FromFile(strTemp + "temp3" + SkinLoad.ToString + ".png")
         Else
             Me.MenuStrip1.BackgroundImage = Nothing
         End If
-        If Mid(sArray(9), 2, 1) = 1 Then
+        If Mid(fields(9), 2, 1) = 1 Then
             Me.Panel1.BackgroundImage = Image.FromFile(strTemp + "temp4" + SkinLoad.ToString + ".png")
         Else
 
@@ -115,7 +115,7 @@ Partial Public Class Form1
 
 Err0:
         skin("blue")
-        err("The skin """ + skins + """ could not be loaded", "Skinning Error")
+        err("The skin """ + path + """ could not be loaded", "Skinning Error")
 
     End Sub
 
@@ -184,12 +184,12 @@ Err0:
         NoTray()
     End Sub
     Private Sub AboutTheCurrentSkinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTheCurrentSkinToolStripMenuItem.Click
-        Dim sArray2() As String
+        Dim skinNames() As String
         Dim i As Integer
-        sArray2 = Split("blue,black,creepy orange,puke,pink hearts,pink", ",")
+        skinNames = Split("blue,black,creepy orange,puke,pink hearts,pink", ",")
 
-        For i = 0 To UBound(sArray2) - 1
-            If CStr(My.Settings.skin) = CStr(sArray2(i)) Then
+        For i = 0 To UBound(skinNames) - 1
+            If My.Settings.skin = skinNames(i) Then
             End If
 
         Next i
@@ -262,23 +262,23 @@ Err0:
     End Sub
 
     Sub updateInfo(ByVal url As String)
-        Dim tmpArray() As String
-        Dim sArray() As String
+        Dim nameParts() As String
+        Dim albumParts() As String
         ' Fallback names come from the file name: "C:\Music\Artist - Title.mp3" gives "Artist" and
         ' "Title". Only text before the first dot is kept, so "Mr. X - Y.mp3" yields just "Mr".
-        tmpArray = Split(url, "\")
-        tmpArray = Split(tmpArray(UBound(tmpArray)), ".")
-        tmpArray = Split(tmpArray(0), " - ")
-        timex = WMA.newMedia(url).durationString
+        nameParts = Split(url, "\")
+        nameParts = Split(nameParts(UBound(nameParts)), ".")
+        nameParts = Split(nameParts(0), " - ")
+        duration = WMA.newMedia(url).durationString
         labArt.Text = WMA.newMedia(url).getItemInfo("artist")
         labSong.Text = WMA.newMedia(url).getItemInfo("name")
         labAlbum.Text = WMA.newMedia(url).getItemInfo("album")
         labGen.Text = WMA.newMedia(url).getItemInfo("genre")
         labSize.Text = Numeric2Bytes(WMA.newMedia(url).getItemInfo("size"))
         If labArt.Text = "" Then
-            If UBound(tmpArray) > 0 Then
-                labArt.Text = tmpArray(0)
-                labSong.Text = tmpArray(1)
+            If UBound(nameParts) > 0 Then
+                labArt.Text = nameParts(0)
+                labSong.Text = nameParts(1)
             Else
                 ' When the name has no " - ", the artist label takes the song title.
                 labArt.Text = labSong.Text
@@ -294,9 +294,9 @@ Err0:
 
         ' Text from the first "(" onward is dropped, so "Album (Live)" becomes "Album+" once
         ' spaces are replaced.
-        sArray = Split(WMA.newMedia(url).getItemInfo("album"), "(")
+        albumParts = Split(WMA.newMedia(url).getItemInfo("album"), "(")
         ' This tests the label, which was set to "unknown" above when the album tag was empty.
-        If labAlbum.Text = "unknown" Then Me.picAlbum.Image = My.Resources.nope Else Me.picAlbum.ImageLocation = "http://thumbs.example/thumb.php?q=" + Replace(Uri.EscapeDataString(sArray(0)), "%20", "+") + "&artist=" + Uri.EscapeDataString(Me.labArt.Text) + "&size=100"
+        If labAlbum.Text = "unknown" Then Me.picAlbum.Image = My.Resources.nope Else Me.picAlbum.ImageLocation = "http://thumbs.example/thumb.php?q=" + Replace(Uri.EscapeDataString(albumParts(0)), "%20", "+") + "&artist=" + Uri.EscapeDataString(Me.labArt.Text) + "&size=100"
 
     End Sub
     Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearPlaylistToolStripMenuItem.Click
@@ -334,18 +334,18 @@ Err0:
         Open1.ShowDialog()
 
         extension = Split("wma wav mp3 mp4 asf asx wmv x")
-        Dim arr As String
-        For Each arr In Open1.FileNames
+        Dim file As String
+        For Each file In Open1.FileNames
             For i = 0 To UBound(extension) - 1
-                If LCase(Mid(arr, Len(arr) - 2, 3)) = extension(i) Then Exit For
+                If LCase(Mid(file, Len(file) - 2, 3)) = extension(i) Then Exit For
             Next i
             ' The list has eight entries but the loop stops before the last one, so the "x" entry
-            ' is never compared. i ends at 7 only when none of the real extensions matched the
-            ' last three characters of the name.
-            If i = 7 Then
-                err("""" + arr + """ could not be loaded because the extension is not valid for this application", "Load error")
+            ' is never compared. i ends at UBound(extension) only when none of the real extensions
+            ' matched the last three characters of the name.
+            If i = UBound(extension) Then
+                err("""" + file + """ could not be loaded because the extension is not valid for this application", "Load error")
             Else
-                If arr <> "" Then loadFile(arr)
+                If file <> "" Then loadFile(file)
             End If
 
         Next
@@ -380,7 +380,7 @@ err:
         text = Replace(text, "%size", Me.labSize.Text)
         text = Replace(text, "%number", num)
         text = Replace(text, "%genre", Me.labGen.Text)
-        text = Replace(text, "%time", timex)
+        text = Replace(text, "%time", duration)
         Return text
     End Function
 

@@ -71,7 +71,7 @@ Partial Public Class Form1
     Dim trigger As String = "."
     Dim SkinLoad As Integer = 1
     Dim tmp As String
-    Dim timex As String
+    Dim duration As String
     Public fontr As String
     ''' <summary>
     ''' Field initializers run before the constructor body, so this reads SkinAbout before this
